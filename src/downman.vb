@@ -1,0 +1,3 @@
+Public Class downman
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,127 @@
+Imports System.Net
+Imports System.Threading
+
+''' <summary>
+''' Drives the program's windows from a test: pumps the window messages, answers the next window
+''' that opens, and starts each test on a fresh main window with default settings.
+''' </summary>
+Public Module Ui
+
+    Public Function Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
+        Dim until = DateTime.Now.AddSeconds(seconds)
+        While Not done()
+            If DateTime.Now > until Then Return False
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Closes every open window, resets My.Settings and shows the default instance of Form, as the
+    ''' application framework does, once its first tab is there.
+    ''' </summary>
+    Public Function MainWindow() As Form
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            open.Dispose()
+        Next
+        Global.WindowsApplication2.My.Settings.Reset()
+        Dim main = Global.WindowsApplication2.My.MyProject.Forms.Form
+        main.Show()
+        Pump(Function() main.TabControl0.TabPages.Count = 1)
+        Return main
+    End Function
+
+    Public Function Browser(ByVal main As Form) As WebBrowser
+        Return CType(main.TabControl0.SelectedTab.Controls(0), WebBrowser)
+    End Function
+
+    ''' <summary>
+    ''' Runs answer, from a timer on this thread, on the next window that opens while the caller's
+    ''' modal dialog or message box holds the thread.
+    ''' </summary>
+    Public Sub OnNextWindow(ByVal answer As Action(Of Form))
+        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim opened = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso Not before.Contains(f))
+                                   If opened IsNot Nothing Then
+                                       timer.Stop()
+                                       answer(opened)
+                                   End If
+                               End Sub
+        timer.Start()
+    End Sub
+End Module
+
+''' <summary>
+''' Serves fixed bodies from 127.0.0.1 on a free port, honouring a Range request; any other path
+''' answers 404. Delay slows each 1 KB written, for a download that has to be caught mid-way.
+''' </summary>
+Public Class PageServer
+    Implements IDisposable
+
+    Private ReadOnly listener As New HttpListener
+    Public ReadOnly Bodies As New Dictionary(Of String, Byte())
+    Public ReadOnly Root As String
+    Public Delay As Integer
+
+    Public Sub New()
+        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Root = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
+        probe.Stop()
+        listener.Prefixes.Add(Root)
+        listener.Start()
+        Dim serving As New Thread(AddressOf Serve) With {.IsBackground = True}
+        serving.Start()
+    End Sub
+
+    Public Function Page(ByVal path As String, ByVal title As String, ByVal body As String) As String
+        Bodies("/" & path) = Text.Encoding.UTF8.GetBytes("<html><head><title>" & title & "</title></head><body>" & body & "</body></html>")
+        Return Root & path
+    End Function
+
+    Private Sub Serve()
+        While listener.IsListening
+            Try
+                Dim context = listener.GetContext()
+                ThreadPool.QueueUserWorkItem(Sub() Answer(context))
+            Catch ex As Exception
+                Return
+            End Try
+        End While
+    End Sub
+
+    Private Sub Answer(ByVal context As HttpListenerContext)
+        Dim response = context.Response
+        Try
+            Dim body As Byte() = Nothing
+            If Not Bodies.TryGetValue(context.Request.Url.AbsolutePath, body) Then
+                response.StatusCode = 404
+                response.Close()
+                Return
+            End If
+            Dim start = 0
+            Dim range = context.Request.Headers("Range")
+            If range IsNot Nothing Then
+                start = Integer.Parse(range.Substring("bytes=".Length).Split("-"c)(0))
+                response.StatusCode = 206
+                response.AddHeader("Content-Range", String.Format("bytes {0}-{1}/{2}", start, body.Length - 1, body.Length))
+            End If
+            response.ContentType = If(context.Request.Url.AbsolutePath.EndsWith(".html"), "text/html; charset=utf-8", "application/octet-stream")
+            response.ContentLength64 = body.Length - start
+            For offset = start To body.Length - 1 Step 1024
+                response.OutputStream.Write(body, offset, Math.Min(1024, body.Length - offset))
+                If Delay > 0 Then Thread.Sleep(Delay)
+            Next
+            response.Close()
+        Catch ex As Exception
+            ' The client went away, as a paused or cancelled download does.
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        listener.Close()
+    End Sub
+End Class
