@@ -184,7 +184,7 @@ Partial Public Class Form
 
     ''' <summary>
     ''' wb is created here but never put on a tab; the tab handlers use the browser in the selected
-    ''' tab, while Form1_Load and the screenshot use wb.
+    ''' tab, while Form1_Load uses wb.
     ''' </summary>
     Public Sub New()
         InitializeComponent()
@@ -284,7 +284,7 @@ Partial Public Class Form
         TabControl0.Controls.Remove(Me.TabControl0.SelectedTab)
     End Sub
 
-    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseTabToolStripMenuItem.Click
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         TabControl0.Controls.Remove(Me.TabControl0.SelectedTab)
     End Sub
 
@@ -333,7 +333,7 @@ Partial Public Class Form
     End Sub
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("http://203.0.113.10:8080")
+        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.RvrLogin)
     End Sub
 
     ''' <summary>
@@ -354,6 +354,13 @@ Partial Public Class Form
 
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         AboutBox1.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The status bar's Zoom items, each zooming the selected tab by the percent it shows.
+    ''' </summary>
+    Private Sub ZoomPercent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click, ToolStripMenuItem4.Click, ToolStripMenuItem3.Click, ToolStripMenuItem2.Click
+        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ActiveXInstance.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_DONTPROMPTUSER, CInt(Val(sender.Text)), Nothing)
     End Sub
 
     Private Sub ToolStripButton1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton1.MouseHover
@@ -418,7 +425,7 @@ Partial Public Class Form
         MsgBox("This Feature will be available in the next version", +Me.Text = "Dalvanex Browser 5.0")
     End Sub
 
-    Private Sub ZoomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ZoomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageZoomToolStripMenuItem.Click
         MsgBox("This Feature will be available in the next version", +Me.Text = "Dalvanex Browser 5.0")
     End Sub
 
@@ -572,7 +579,7 @@ Partial Public Class Form
     End Sub
 
     Private Sub ViewPageSourceToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewPageSourceToolStripMenuItem1.Click
-
+        RichTextBox1.Text = CType(TabControl0.SelectedTab.Controls(0), WebBrowser).DocumentText
         RichTextBox1.Show()
     End Sub
 
@@ -603,13 +610,13 @@ Partial Public Class Form
 
     Private Sub TakeScreenshotToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TakeScreenshotToolStripMenuItem.Click
 
-        ' Size and position come from wb, not from the browser in the selected tab.
-        Dim bmp As New Bitmap(wb.ClientSize.Width, wb.ClientSize.Height)
+        Dim page = CType(TabControl0.SelectedTab.Controls(0), WebBrowser)
+        Dim bmp As New Bitmap(page.ClientSize.Width, page.ClientSize.Height)
         Dim g As Graphics = Graphics.FromImage(bmp)
 
         ' CopyFromScreen copies pixels from the screen, so any window overlapping that rectangle
         ' ends up in the image.
-        g.CopyFromScreen(Me.PointToScreen(wb.Location), New Point(0, 0), wb.ClientSize)
+        g.CopyFromScreen(page.PointToScreen(New Point(0, 0)), New Point(0, 0), page.ClientSize)
         ' Fixed path: each screenshot overwrites the previous one.
         bmp.Save("c:\screenshot.jpg")
         System.Windows.Forms.MessageBox.Show("Screen Shot Saved! in C:/", "Save the current screen")
