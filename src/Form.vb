@@ -426,7 +426,7 @@ Partial Public Class Form
     End Sub
 
     Private Sub ZoomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageZoomToolStripMenuItem.Click
-        MsgBox("This Feature will be available in the next version", +Me.Text = "Dalvanex Browser 5.0")
+        MsgBox("This Feature will be available in the next version", , "Dalvanex Browser 5.0")
     End Sub
 
     ''' <summary>
