@@ -7,6 +7,20 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
 
+    ''' <summary>
+    ''' Windows left open when the run ends are disposed here, on the tests' own thread: left to
+    ''' the finalizer, Mono's toolbar combo box throws while the test domain unloads.
+    ''' </summary>
+    Sub New()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() CloseAll()
+    End Sub
+
+    Private Sub CloseAll()
+        For Each open As System.Windows.Forms.Form In Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
+            open.Dispose()
+        Next
+    End Sub
+
     Public Function Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
         Dim until = DateTime.Now.AddSeconds(seconds)
         While Not done()
@@ -22,9 +36,7 @@ Public Module Ui
     ''' application framework does, once its first tab is there.
     ''' </summary>
     Public Function MainWindow() As Form
-        For Each open As System.Windows.Forms.Form In Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
-            open.Dispose()
-        Next
+        CloseAll()
         Global.WindowsApplication2.My.Settings.Reset()
         Dim main = Global.WindowsApplication2.My.MyProject.Forms.Form
         main.Show()
