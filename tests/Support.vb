@@ -22,7 +22,7 @@ Public Module Ui
     ''' application framework does, once its first tab is there.
     ''' </summary>
     Public Function MainWindow() As Form
-        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+        For Each open As System.Windows.Forms.Form In Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
             open.Dispose()
         Next
         Global.WindowsApplication2.My.Settings.Reset()
@@ -40,11 +40,11 @@ Public Module Ui
     ''' Runs answer, from a timer on this thread, on the next window that opens while the caller's
     ''' modal dialog or message box holds the thread.
     ''' </summary>
-    Public Sub OnNextWindow(ByVal answer As Action(Of Form))
-        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+    Public Sub OnNextWindow(ByVal answer As Action(Of System.Windows.Forms.Form))
+        Dim before As New HashSet(Of System.Windows.Forms.Form)(Application.OpenForms.Cast(Of System.Windows.Forms.Form))
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim opened = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso Not before.Contains(f))
+                                   Dim opened = Application.OpenForms.Cast(Of System.Windows.Forms.Form).FirstOrDefault(Function(f) f.Visible AndAlso Not before.Contains(f))
                                    If opened IsNot Nothing Then
                                        timer.Stop()
                                        answer(opened)
