@@ -1,0 +1,283 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.IO
+Imports System.Reflection
+Imports Microsoft.Win32
+Imports Window = System.Windows.Forms.Form
+
+''' <summary>
+''' The main window's jobs, driven through its own controls, on pages that the stand-in browser
+''' engine (stubs/WebBrowser.vb) loads from a PageServer on 127.0.0.1.
+''' </summary>
+Public Class BrowsingTests
+    Implements IDisposable
+
+    Private Const Hidden = BindingFlags.Instance Or BindingFlags.NonPublic
+    Private ReadOnly server As New PageServer
+    Private ReadOnly main As Form = Ui.MainWindow()
+
+    ' The values that Form passes late-bound to ActiveXInstance.ExecWB.
+    Private Enum Exec
+        OLECMDID_OPTICAL_ZOOM = 63
+    End Enum
+    Private Enum ExecOpt
+        OLECMDEXECOPT_DODEFAULT
+        OLECMDEXECOPT_PROMPTUSER
+        OLECMDEXECOPT_DONTPROMPTUSER
+    End Enum
+
+    ''' <summary>
+    ''' Closes this test's windows too, the second window among them: left open when the run ends,
+    ''' Mono disposes them from the finalizer after the display is gone, and the run crashes.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        server.Dispose()
+        For Each open In Application.OpenForms.Cast(Of Window)().ToList()
+            open.Dispose()
+        Next
+    End Sub
+
+    Private Shared ReadOnly Property Settings As Global.WindowsApplication2.My.MySettings
+        Get
+            Return Global.WindowsApplication2.My.Settings
+        End Get
+    End Property
+
+    Private ReadOnly Property PageText As String
+        Get
+            Return Ui.Browser(main).Controls(0).Text
+        End Get
+    End Property
+
+    ''' <summary>Does what a person does, then waits until the selected tab shows address.</summary>
+    Private Sub Shows(ByVal address As String, Optional ByVal action As Action = Nothing)
+        action?.Invoke()
+        Assert.True(Ui.Pump(Function() Ui.Browser(main).Url?.ToString() = address), "the tab never showed " & address)
+    End Sub
+
+    Private Sub Enter(ByVal address As String)
+        main.ToolStripComboBox1.Text = address
+        GetType(Control).GetMethod("OnKeyDown", Hidden).Invoke(main.ToolStripComboBox1.ComboBox, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    Private Shared Function Click(ByVal window As Window, ByVal button As String) As Button
+        Dim found = window.Controls.OfType(Of Button)().First(Function(b) b.Text = button)
+        found.PerformClick()
+        Return found
+    End Function
+
+    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Return owner.GetType().GetField(name, Hidden).GetValue(owner)
+    End Function
+
+    ''' <summary>Answers Mono's file dialog: the file name goes into its editable combo box.</summary>
+    Private Shared Sub Choose(ByVal file As String, ByVal button As String)
+        Ui.OnNextWindow(Sub(dialog)
+                            ' Mono's dialog lists its folder on a thread, which fails if the dialog closes first.
+                            Dim folder = Field(dialog.Controls.OfType(Of ListView)().Single(), "vfs")
+                            Ui.Pump(Function() Not If(CType(Field(folder, "worker"), Threading.Thread)?.IsAlive, False))
+                            dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                            Click(dialog, button)
+                        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TypedAddressesLoadWithEnterAndGoAndTheWindowShowsThePage()
+        Dim alpha = server.Page("a.html", "Alpha &amp; co", "<p>Hello <b>world</b></p><script>hidden()</script>")
+        Dim beta = server.Page("b.html", "Beta", "<p>Second</p>")
+        Shows(alpha, Sub() Enter(alpha))
+        Assert.Equal("Hello world", PageText)
+        Assert.Equal("Alpha & co", main.TabControl0.SelectedTab.Text)
+        Assert.Equal("Alpha & co | Dalvanex Browser 5.0 ", main.Text)
+        Assert.Equal("Done", main.ToolStripStatusLabel1.Text)
+        Assert.Equal(server.Bodies("/a.html").Length, main.ToolStripProgressBar1.Maximum)
+        Assert.Equal(0, main.ToolStripProgressBar1.Value)
+        Assert.Contains(alpha, Settings.History.Cast(Of String))
+
+        ' Without a scheme the address is taken as http, as by the real control.
+        main.ToolStripComboBox1.Text = beta.Substring("http://".Length)
+        Shows(beta, Sub() main.ToolStripButton6.PerformClick())
+        Assert.Equal(beta, main.ToolStripComboBox1.Text)
+        Assert.Equal("Beta", main.TabControl0.SelectedTab.Text)
+
+        Shows("about:blank", Sub() Enter("about:blank"))
+        Assert.Equal("Dalvanex Browser 5.0", main.Text)
+        Assert.Equal("", PageText)
+    End Sub
+
+    <Fact>
+    Public Sub BackForwardRefreshAndHomeMoveThroughTheTabsPages()
+        Dim alpha = server.Page("a.html", "Alpha", "<p>First</p>")
+        Dim beta = server.Page("b.html", "Beta", "<p>Second</p>")
+        Dim start = server.Page("home.html", "Start", "<p>Start page</p>")
+        Shows(alpha, Sub() Enter(alpha))
+        Shows(beta, Sub() Enter(beta))
+        Shows(alpha, Sub() main.ToolStripButton1.PerformClick())
+        Shows(beta, Sub() main.ToolStripButton11.PerformClick())
+        server.Page("b.html", "Beta", "<p>Changed</p>")
+        main.ToolStripButton3.PerformClick()
+        Assert.True(Ui.Pump(Function() PageText = "Changed"))
+
+        Dim ie = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Internet Explorer\Main")
+        ie.SetValue("Start Page", start)
+        Shows(start, Sub() main.ToolStripButton2.PerformClick())
+        ie.DeleteValue("Start Page")
+        Shows("about:blank", Sub() main.ToolStripButton2.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub BookmarkAddsTheLoadedPageSavesAndSaysSo()
+        Dim said As String = Nothing
+        Ui.OnNextWindow(Sub(box)
+                            said = CStr(Field(box, "msgbox_text"))
+                            Click(box, "OK")
+                        End Sub)
+        ' A new tab whose home page has not arrived yet (this thread shows it only once it pumps
+        ' messages) has no page: nothing is bookmarked.
+        Dim page = server.Page("mark.html", "Mark", "<p>Keep me</p>")
+        Settings.Home = page
+        main.ToolStripButton4.PerformClick()
+        main.ToolStripButton10.PerformClick()
+        Assert.Empty(Settings.Bookmarks)
+        Assert.Null(said)
+
+        Shows(page)
+        main.ToolStripButton10.PerformClick()
+        Assert.Equal(page & " Has Been Bookmarked!", said)
+        Settings.Reload()
+        Assert.Equal({page}, Settings.Bookmarks.Cast(Of String))
+    End Sub
+
+    <Fact>
+    Public Sub NewTabsOpenOnTheHomePageChosenInSettingsAndTabsClose()
+        Dim home = server.Page("home.html", "Home", "<p>Welcome</p>")
+        Ui.OnNextWindow(Sub(box)
+                            box.Controls.OfType(Of TextBox)().Single().Text = home
+                            Click(box, "OK")
+                        End Sub)
+        main.ChangeHomePageToolStripMenuItem1.PerformClick()
+        Assert.Equal(home, Settings.Home)
+
+        For Each opener As ToolStripItem In {main.ToolStripButton4, main.NewTabToolStripMenuItem, main.NewTabToolStripMenuItem1}
+            Dim count = main.TabControl0.TabCount
+            Shows(home, Sub() opener.PerformClick())
+            Assert.Equal(count + 1, main.TabControl0.TabCount)
+            Assert.Equal("Welcome", PageText)
+        Next
+        main.ToolStripButton5.PerformClick()
+        main.CloseTabToolStripMenuItem1.PerformClick()
+        Assert.Equal(2, main.TabControl0.TabCount)
+
+        main.NewWindowToolStripMenuItem.PerformClick()
+        Dim second = Application.OpenForms.OfType(Of Form)().Single(Function(f) f IsNot main)
+        Assert.True(Ui.Pump(Function() second.TabControl0.TabCount = 1 AndAlso second.ToolStripComboBox1.Text = home))
+    End Sub
+
+    <Fact>
+    Public Sub QuickLinksShowAndOutsideSitesFailWithAPageSayingWhy()
+        main.ToolStripComboBox1.PerformClick()
+        Assert.True(main.Panel1.Visible)
+        Shows("https://www.facebook.com/", Sub() main.Button1.PerformClick())
+        Assert.NotEqual("Done", main.ToolStripStatusLabel1.Text)
+        Assert.Contains(main.ToolStripStatusLabel1.Text, PageText)
+        Assert.StartsWith("https://www.facebook.com/ could not be shown:", PageText)
+        Assert.Equal("This page can't be displayed", main.TabControl0.SelectedTab.Text)
+        Assert.DoesNotContain("https://www.facebook.com/", Settings.History.Cast(Of String))
+    End Sub
+
+    <Fact>
+    Public Sub ContextMenuCopiesAndSelectsThePageTextWhichStaysReadOnly()
+        Dim page = server.Page("a.html", "A", "<p>Some words</p>")
+        Shows(page, Sub() Enter(page))
+        Dim box = CType(Ui.Browser(main).Controls(0), TextBox)
+        Assert.Same(main.ContextMenu1, box.ContextMenuStrip)
+        Assert.Null(box.ContextMenu)
+        main.SelectAllToolStripMenuItem.PerformClick()
+        Assert.Equal("Some words", box.SelectedText)
+        Clipboard.SetText("before")
+        main.CopyToolStripMenuItem.PerformClick()
+        Assert.Equal("Some words", Clipboard.GetText())
+        Clipboard.SetText("before")
+        main.CutToolStripMenuItem.PerformClick()
+        Assert.Equal("Some words", Clipboard.GetText())
+        Clipboard.SetText("pasted")
+        main.PasteToolStripMenuItem.PerformClick()
+        Assert.Equal("Some words", box.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PageInfoPrintAndPackPageIntoFileWorkOnThePage()
+        Dim page = server.Page("a.html", "Info", "<p>Printed words</p>")
+        Shows(page, Sub() Enter(page))
+        Dim said As String = Nothing
+        Ui.OnNextWindow(Sub(box)
+                            said = CStr(Field(box, "msgbox_text"))
+                            Click(box, "OK")
+                        End Sub)
+        main.PageInfoToolStripMenuItem1.PerformClick()
+        Assert.Equal(String.Format("Title: Info{0}Address: {1}{0}Type: text/html; charset=utf-8{0}Size: {2} bytes",
+                                   vbCrLf, page, server.Bodies("/a.html").Length), said)
+
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".html")
+        Choose(file, "Save")
+        main.PackPageIntoFileToolStripMenuItem.PerformClick()
+        Assert.Equal(server.Bodies("/a.html"), IO.File.ReadAllBytes(file))
+        IO.File.Delete(file)
+
+        ' No printer here: the page is printed onto a picture instead, and the dialog cancelled.
+        Dim sheet As New Bitmap(300, 100)
+        Ui.OnNextWindow(Sub(dialog)
+                            Dim document = CType(Field(dialog, "owner"), PrintDialog).Document
+                            Using g = Graphics.FromImage(sheet)
+                                g.Clear(Color.White)
+                                Dim sheetPage As New PrintPageEventArgs(g, New Rectangle(10, 10, 280, 80), New Rectangle(0, 0, 300, 100), Nothing)
+                                GetType(PrintDocument).GetMethod("OnPrintPage", Hidden).Invoke(document, {sheetPage})
+                            End Using
+                            Click(dialog, "Cancel")
+                        End Sub)
+        main.PrintPageToolStripMenuItem.PerformClick()
+        Dim inked = Enumerable.Range(0, 300 * 100).Count(Function(i) sheet.GetPixel(i Mod 300, i \ 300).GetBrightness() < 0.5)
+        Assert.InRange(inked, 50, 3000)
+    End Sub
+
+    <Fact>
+    Public Sub OpenAPdfFileShowsItsText()
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".pdf")
+        Dim text = "BT /F1 12 Tf 10 20 Td (Hello from a PDF) Tj ET"
+        IO.File.WriteAllText(file, "%PDF-1.4" & vbLf & "1 0 obj<</Type/Catalog/Pages 2 0 R>>endobj 2 0 obj<</Type/Pages/Kids[3 0 R]/Count 1>>endobj " &
+            "3 0 obj<</Type/Page/Parent 2 0 R/MediaBox[0 0 300 50]/Contents 4 0 R/Resources<</Font<</F1<</Type/Font/Subtype/Type1/BaseFont/Helvetica>>>>>>>>endobj " &
+            "4 0 obj<</Length " & text.Length & ">>stream" & vbLf & text & vbLf & "endstream endobj trailer<</Root 1 0 R>>" & vbLf & "%%EOF" & vbLf)
+        Choose(file, "Open")
+        Shows(New Uri(file).AbsoluteUri, Sub() main.OpenAPdfFileToolStripMenuItem.PerformClick())
+        Assert.Equal("Hello from a PDF", PageText.Trim())
+        Assert.Equal(Path.GetFileName(file), main.TabControl0.SelectedTab.Text)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub FullScreenComesAndGoesAndF6PutsTheCursorInTheAddressBox()
+        main.FullScreenToolStripMenuItem.PerformClick()
+        ' Without a window manager (Xvfb) the window can't be maximized, so WindowState isn't checked.
+        Assert.Equal(FormBorderStyle.None, main.FormBorderStyle)
+        Assert.True(main.TopMost AndAlso main.ToolStripStatusLabel3.Visible)
+        main.ToolStripStatusLabel3.PerformClick()
+        Assert.Equal(FormBorderStyle.Sizable, main.FormBorderStyle)
+        Assert.False(main.TopMost OrElse main.ToolStripStatusLabel3.Visible)
+
+        Ui.Browser(main).Controls(0).Focus()
+        Assert.False(main.ToolStripComboBox1.Focused)
+        GetType(Control).GetMethod("OnKeyUp", Hidden).Invoke(main, {New KeyEventArgs(Keys.F6)})
+        Assert.True(Ui.Pump(Function() main.ToolStripComboBox1.Focused))
+    End Sub
+
+    <Fact>
+    Public Sub ActiveXInstanceZoomsThePageTextLateBound()
+        Dim box = Ui.Browser(main).Controls(0)
+        Dim size = box.Font.Size
+        Dim engine As Object = Ui.Browser(main).ActiveXInstance
+        engine.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_DONTPROMPTUSER, 200, Nothing)
+        Assert.Equal(size * 2, box.Font.Size, 1)
+        engine.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_DONTPROMPTUSER, 50, Nothing)
+        Assert.Equal(size / 2, box.Font.Size, 1)
+    End Sub
+End Class
