@@ -16,16 +16,6 @@ Public Class BrowsingTests
     Private ReadOnly server As New PageServer
     Private ReadOnly main As Form = Ui.MainWindow()
 
-    ' The values that Form passes late-bound to ActiveXInstance.ExecWB.
-    Private Enum Exec
-        OLECMDID_OPTICAL_ZOOM = 63
-    End Enum
-    Private Enum ExecOpt
-        OLECMDEXECOPT_DODEFAULT
-        OLECMDEXECOPT_PROMPTUSER
-        OLECMDEXECOPT_DONTPROMPTUSER
-    End Enum
-
     ''' <summary>
     ''' Closes this test's windows too, the second window among them: left open when the run ends,
     ''' Mono disposes them from the finalizer after the display is gone, and the run crashes.
@@ -270,14 +260,115 @@ Public Class BrowsingTests
         Assert.True(Ui.Pump(Function() main.ToolStripComboBox1.Focused))
     End Sub
 
+    ''' <summary>Answers the next message box with OK and gives what it said.</summary>
+    Private Shared Function Said() As Func(Of String)
+        Dim text As String = Nothing
+        Ui.OnNextWindow(Sub(box)
+                            text = CStr(Field(box, "msgbox_text"))
+                            Click(box, "OK")
+                        End Sub)
+        Return Function() text
+    End Function
+
+    ''' <summary>Opens History or Bookmarks from the menu and gives the list it showed.</summary>
+    Private Function Listed(ByVal opener As ToolStripItem, Optional ByVal pick As String = Nothing) As String()
+        Dim items As String() = Nothing
+        Ui.OnNextWindow(Sub(window)
+                            Dim list = window.Controls.OfType(Of ListBox)().Single()
+                            items = list.Items.Cast(Of String)().ToArray()
+                            If pick Is Nothing Then
+                                window.Close()
+                            Else
+                                list.SelectedItem = pick
+                                GetType(Control).GetMethod("OnDoubleClick", Hidden).Invoke(list, {EventArgs.Empty})
+                            End If
+                        End Sub)
+        opener.PerformClick()
+        Return items
+    End Function
+
     <Fact>
-    Public Sub ActiveXInstanceZoomsThePageTextLateBound()
+    Public Sub HistoryListsTypedAndLoadedPagesOnceAndOpensTheOneDoubleClicked()
+        Dim alpha = server.Page("a.html", "Alpha", "<p>First</p>")
+        Dim beta = server.Page("b.html", "Beta", "<p>Second</p>")
+        Shows(alpha, Sub() Enter(alpha))
+        main.ToolStripComboBox1.Text = beta
+        Shows(beta, Sub() main.ToolStripButton6.PerformClick())
+        For Each opening In {1, 2}
+            Dim items = Listed(main.HistoryToolStripMenuItem)
+            Assert.Equal(1, items.Count(Function(item) item = alpha))
+            Assert.Equal(1, items.Count(Function(item) item = beta))
+        Next
+        Shows(alpha, Sub() Listed(main.HistoryToolStripMenuItem, alpha))
+        Assert.Equal("First", PageText)
+    End Sub
+
+    <Fact>
+    Public Sub BookmarksListsTheBookmarkedPagesAndOpensTheOneDoubleClicked()
+        Dim page = server.Page("mark.html", "Mark", "<p>Kept</p>")
+        Assert.Empty(Listed(main.BookmarksToolStripMenuItem))
+        Shows(page, Sub() Enter(page))
+        Said()
+        main.ToolStripButton10.PerformClick()
+        Shows("about:blank", Sub() Enter("about:blank"))
+        Dim items As String() = Nothing
+        Shows(page, Sub() items = Listed(main.BookmarksToolStripMenuItem, page))
+        Assert.Equal({page}, items)
+    End Sub
+
+    <Fact>
+    Public Sub ViewPageSourceShowsTheSelectedTabsSource()
+        Dim page = server.Page("a.html", "Source", "<p>Shown</p>")
+        Shows(page, Sub() Enter(page))
+        main.ViewPageSourceToolStripMenuItem1.PerformClick()
+        Assert.True(main.RichTextBox1.Visible)
+        Assert.Equal(System.Text.Encoding.UTF8.GetString(server.Bodies("/a.html")), main.RichTextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ScreenshotTakesTheSelectedTabsPage()
+        Dim page = server.Page("a.html", "Shot", "<p>Pictured</p>")
+        Shows(page, Sub() Enter(page))
+        Dim shot = "c:\screenshot.jpg"
+        IO.File.Delete(shot)
+        ' Each new window opens further down and right; this one must lie within the screen.
+        main.Location = New Point(0, 0)
+        Ui.Pump(Function() False, 1)
+        Dim size = Ui.Browser(main).ClientSize
+        Dim message = Said()
+        main.TakeScreenshotToolStripMenuItem.PerformClick()
+        Assert.Equal("Screen Shot Saved! in C:/", message())
+        Using picture As New Bitmap(shot)
+            Assert.Equal(size, picture.Size)
+        End Using
+        IO.File.Delete(shot)
+    End Sub
+
+    <Fact>
+    Public Sub CloseTabClosesOneTab()
+        main.ToolStripButton4.PerformClick()
+        main.ToolStripButton4.PerformClick()
+        main.CloseTabToolStripMenuItem.PerformClick()
+        Assert.Equal(2, main.TabControl0.TabCount)
+    End Sub
+
+    <Fact>
+    Public Sub ZoomItemsScaleTheSelectedPageAndPageZoomIsNotThereYet()
         Dim box = Ui.Browser(main).Controls(0)
         Dim size = box.Font.Size
-        Dim engine As Object = Ui.Browser(main).ActiveXInstance
-        engine.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_DONTPROMPTUSER, 200, Nothing)
-        Assert.Equal(size * 2, box.Font.Size, 1)
-        engine.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_DONTPROMPTUSER, 50, Nothing)
-        Assert.Equal(size / 2, box.Font.Size, 1)
+        For Each zoom In {main.ToolStripMenuItem5, main.ToolStripMenuItem4, main.ToolStripMenuItem2, main.ToolStripMenuItem3}
+            zoom.PerformClick()
+            Assert.Equal(size * Val(zoom.Text) / 100, box.Font.Size, 1)
+        Next
+        Dim message = Said()
+        main.PageZoomToolStripMenuItem.PerformClick()
+        Assert.Equal("This Feature will be available in the next version", message())
+    End Sub
+
+    <Fact>
+    Public Sub RvrLoginGoesToTheAddressInSettings()
+        Settings.RvrLogin = server.Page("rvr.html", "RVR", "<p>Log in</p>")
+        main.ToolStripComboBox1.PerformClick()
+        Shows(Settings.RvrLogin, Sub() main.Button15.PerformClick())
     End Sub
 End Class

@@ -15,6 +15,8 @@ Public Module Ui
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() CloseAll()
     End Sub
 
+    Private pending As System.Windows.Forms.Timer
+
     Private Sub CloseAll()
         For Each open As System.Windows.Forms.Form In Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
             open.Dispose()
@@ -36,6 +38,8 @@ Public Module Ui
     ''' application framework does, once its first tab is there.
     ''' </summary>
     Public Function MainWindow() As Form
+        ' An answer that a failed test left waiting must not answer this test's windows.
+        If pending IsNot Nothing Then pending.Stop()
         CloseAll()
         Global.WindowsApplication2.My.Settings.Reset()
         Dim main = Global.WindowsApplication2.My.MyProject.Forms.Form
@@ -55,6 +59,7 @@ Public Module Ui
     Public Sub OnNextWindow(ByVal answer As Action(Of System.Windows.Forms.Form))
         Dim before As New HashSet(Of System.Windows.Forms.Form)(Application.OpenForms.Cast(Of System.Windows.Forms.Form))
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        pending = timer
         AddHandler timer.Tick, Sub()
                                    Dim opened = Application.OpenForms.Cast(Of System.Windows.Forms.Form).FirstOrDefault(Function(f) f.Visible AndAlso Not before.Contains(f))
                                    If opened IsNot Nothing Then
