@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Net
-Imports System.Threading
-
 ''' <summary>
 ''' Downloads one http or https address to one local file on a background thread. Pause keeps
 ''' the partial file and Resume carries on from its length with a Range request; Cancel removes

@@ -1,10 +1,3 @@
-Imports System.Drawing.Printing
-Imports System.IO
-Imports System.Net
-Imports System.Text
-Imports System.Text.RegularExpressions
-Imports System.Threading
-
 ''' <summary>
 ''' A stand-in for the browser engine, which can't be had here (Mono's WebBrowser has none): it loads
 ''' the page itself (http and https, a file, about:blank) in the background and shows its plain text

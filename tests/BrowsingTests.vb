@@ -1,10 +1,3 @@
-Imports System.Drawing
-Imports System.Drawing.Printing
-Imports System.IO
-Imports System.Reflection
-Imports Microsoft.Win32
-Imports Window = System.Windows.Forms.Form
-
 ''' <summary>
 ''' The main window's jobs, driven through its own controls, on pages that the stand-in browser
 ''' engine (stubs/WebBrowser.vb) loads from a PageServer on 127.0.0.1.

@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class DownloadTests
 
     Private Shared Function Serve(ByVal server As PageServer, ByVal name As String, ByVal size As Integer) As String

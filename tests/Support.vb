@@ -1,6 +1,3 @@
-Imports System.Net
-Imports System.Threading
-
 ''' <summary>
 ''' Drives the program's windows from a test: pumps the window messages, answers the next window
 ''' that opens, and starts each test on a fresh main window with default settings.

@@ -1,6 +1,3 @@
-Imports System.Drawing
-Imports System.Reflection
-
 Public Class ThemeTests
 
     Private Shared Function Forms() As Global.WindowsApplication2.My.MyProject.MyForms
