@@ -9,15 +9,8 @@ Public Class BrowsingTests
     Private ReadOnly server As New PageServer
     Private ReadOnly main As Form = Ui.MainWindow()
 
-    ''' <summary>
-    ''' Closes this test's windows too, the second window among them: left open when the run ends,
-    ''' Mono disposes them from the finalizer after the display is gone, and the run crashes.
-    ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         server.Dispose()
-        For Each open In Application.OpenForms.Cast(Of Window)().ToList()
-            open.Dispose()
-        Next
     End Sub
 
     Private Shared ReadOnly Property Settings As Global.WindowsApplication2.My.MySettings
@@ -110,11 +103,7 @@ Public Class BrowsingTests
 
     <Fact>
     Public Sub BookmarkAddsTheLoadedPageSavesAndSaysSo()
-        Dim said As String = Nothing
-        Ui.OnNextWindow(Sub(box)
-                            said = CStr(Field(box, "msgbox_text"))
-                            Click(box, "OK")
-                        End Sub)
+        Dim message = Said()
         ' A new tab whose home page has not arrived yet (this thread shows it only once it pumps
         ' messages) has no page: nothing is bookmarked.
         Dim page = server.Page("mark.html", "Mark", "<p>Keep me</p>")
@@ -122,11 +111,11 @@ Public Class BrowsingTests
         main.ToolStripButton4.PerformClick()
         main.ToolStripButton10.PerformClick()
         Assert.Empty(Settings.Bookmarks)
-        Assert.Null(said)
+        Assert.Null(message())
 
         Shows(page)
         main.ToolStripButton10.PerformClick()
-        Assert.Equal(page & " Has Been Bookmarked!", said)
+        Assert.Equal(page & " Has Been Bookmarked!", message())
         Settings.Reload()
         Assert.Equal({page}, Settings.Bookmarks.Cast(Of String))
     End Sub
@@ -192,14 +181,10 @@ Public Class BrowsingTests
     Public Sub PageInfoPrintAndPackPageIntoFileWorkOnThePage()
         Dim page = server.Page("a.html", "Info", "<p>Printed words</p>")
         Shows(page, Sub() Enter(page))
-        Dim said As String = Nothing
-        Ui.OnNextWindow(Sub(box)
-                            said = CStr(Field(box, "msgbox_text"))
-                            Click(box, "OK")
-                        End Sub)
+        Dim message = Said()
         main.PageInfoToolStripMenuItem1.PerformClick()
         Assert.Equal(String.Format("Title: Info{0}Address: {1}{0}Type: text/html; charset=utf-8{0}Size: {2} bytes",
-                                   vbCrLf, page, server.Bodies("/a.html").Length), said)
+                                   vbCrLf, page, server.Bodies("/a.html").Length), message())
 
         Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".html")
         Choose(file, "Save")

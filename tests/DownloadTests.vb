@@ -75,30 +75,23 @@ Public Class DownloadTests
     Public Sub DownloaderWindowNeedsAnAddressThenDownloadsFromItsButtons()
         Using server As New PageServer
             Dim address = Serve(server, "c.bin", 50000)
-            Try
-                Ui.MainWindow().ToolStripButton8.PerformClick()
-                Dim window = Global.WindowsApplication2.My.MyProject.Forms.downman
-                Assert.True(window.Visible)
-                Dim file = TempFile()
-                window.SaveToBox.Text = file
-                window.DownloadButton.PerformClick()
-                Ui.Pump(Function() False, 1)
-                Assert.Equal("Enter an address to download.", window.StatusLabel.Text)
-                Assert.False(IO.File.Exists(file))
+            Ui.MainWindow().ToolStripButton8.PerformClick()
+            Dim window = Global.WindowsApplication2.My.MyProject.Forms.downman
+            Assert.True(window.Visible)
+            Dim file = TempFile()
+            window.SaveToBox.Text = file
+            window.DownloadButton.PerformClick()
+            Ui.Pump(Function() False, 1)
+            Assert.Equal("Enter an address to download.", window.StatusLabel.Text)
+            Assert.False(IO.File.Exists(file))
 
-                window.AddressBox.Text = address
-                window.DownloadButton.PerformClick()
-                Assert.True(Ui.Pump(Function() window.StatusLabel.Text.StartsWith("Completed")))
-                Assert.EndsWith(" of " & 50000.ToString("N0") & " bytes", window.StatusLabel.Text)
-                Assert.Equal(100, window.ProgressBar1.Value)
-                Assert.Equal(server.Bodies("/c.bin"), IO.File.ReadAllBytes(file))
-                IO.File.Delete(file)
-            Finally
-                ' Leaves no window open for the next test or for the end of the run.
-                For Each open In Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
-                    open.Dispose()
-                Next
-            End Try
+            window.AddressBox.Text = address
+            window.DownloadButton.PerformClick()
+            Assert.True(Ui.Pump(Function() window.StatusLabel.Text.StartsWith("Completed")))
+            Assert.EndsWith(" of " & 50000.ToString("N0") & " bytes", window.StatusLabel.Text)
+            Assert.Equal(100, window.ProgressBar1.Value)
+            Assert.Equal(server.Bodies("/c.bin"), IO.File.ReadAllBytes(file))
+            IO.File.Delete(file)
         End Using
     End Sub
 End Class
