@@ -5,7 +5,6 @@
 Public Class BrowsingTests
     Implements IDisposable
 
-    Private Const Hidden = BindingFlags.Instance Or BindingFlags.NonPublic
     Private ReadOnly server As New PageServer
     Private ReadOnly main As Form = Ui.MainWindow()
 
@@ -33,28 +32,7 @@ Public Class BrowsingTests
 
     Private Sub Enter(ByVal address As String)
         main.ToolStripComboBox1.Text = address
-        GetType(Control).GetMethod("OnKeyDown", Hidden).Invoke(main.ToolStripComboBox1.ComboBox, {New KeyEventArgs(Keys.Enter)})
-    End Sub
-
-    Private Shared Function Click(ByVal window As Window, ByVal button As String) As Button
-        Dim found = window.Controls.OfType(Of Button)().First(Function(b) b.Text = button)
-        found.PerformClick()
-        Return found
-    End Function
-
-    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
-        Return owner.GetType().GetField(name, Hidden).GetValue(owner)
-    End Function
-
-    ''' <summary>Answers Mono's file dialog: the file name goes into its editable combo box.</summary>
-    Private Shared Sub Choose(ByVal file As String, ByVal button As String)
-        Ui.OnNextWindow(Sub(dialog)
-                            ' Mono's dialog lists its folder on a thread, which fails if the dialog closes first.
-                            Dim folder = Field(dialog.Controls.OfType(Of ListView)().Single(), "vfs")
-                            Ui.Pump(Function() Not If(CType(Field(folder, "worker"), Threading.Thread)?.IsAlive, False))
-                            dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                            Click(dialog, button)
-                        End Sub)
+        GetType(Control).GetMethod("OnKeyDown", Ui.Hidden).Invoke(main.ToolStripComboBox1.ComboBox, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
     <Fact>
@@ -125,7 +103,7 @@ Public Class BrowsingTests
         Dim home = server.Page("home.html", "Home", "<p>Welcome</p>")
         Ui.OnNextWindow(Sub(box)
                             box.Controls.OfType(Of TextBox)().Single().Text = home
-                            Click(box, "OK")
+                            Ui.Click(box, "OK")
                         End Sub)
         main.ChangeHomePageToolStripMenuItem1.PerformClick()
         Assert.Equal(home, Settings.Home)
@@ -187,7 +165,7 @@ Public Class BrowsingTests
                                    vbCrLf, page, server.Bodies("/a.html").Length), message())
 
         Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".html")
-        Choose(file, "Save")
+        Ui.Choose(file, "Save")
         main.PackPageIntoFileToolStripMenuItem.PerformClick()
         Assert.Equal(server.Bodies("/a.html"), IO.File.ReadAllBytes(file))
         IO.File.Delete(file)
@@ -195,13 +173,13 @@ Public Class BrowsingTests
         ' No printer here: the page is printed onto a picture instead, and the dialog cancelled.
         Dim sheet As New Bitmap(300, 100)
         Ui.OnNextWindow(Sub(dialog)
-                            Dim document = CType(Field(dialog, "owner"), PrintDialog).Document
+                            Dim document = CType(Ui.Field(dialog, "owner"), PrintDialog).Document
                             Using g = Graphics.FromImage(sheet)
                                 g.Clear(Color.White)
                                 Dim sheetPage As New PrintPageEventArgs(g, New Rectangle(10, 10, 280, 80), New Rectangle(0, 0, 300, 100), Nothing)
-                                GetType(PrintDocument).GetMethod("OnPrintPage", Hidden).Invoke(document, {sheetPage})
+                                GetType(PrintDocument).GetMethod("OnPrintPage", Ui.Hidden).Invoke(document, {sheetPage})
                             End Using
-                            Click(dialog, "Cancel")
+                            Ui.Click(dialog, "Cancel")
                         End Sub)
         main.PrintPageToolStripMenuItem.PerformClick()
         Dim inked = Enumerable.Range(0, 300 * 100).Count(Function(i) sheet.GetPixel(i Mod 300, i \ 300).GetBrightness() < 0.5)
@@ -215,7 +193,7 @@ Public Class BrowsingTests
         IO.File.WriteAllText(file, "%PDF-1.4" & vbLf & "1 0 obj<</Type/Catalog/Pages 2 0 R>>endobj 2 0 obj<</Type/Pages/Kids[3 0 R]/Count 1>>endobj " &
             "3 0 obj<</Type/Page/Parent 2 0 R/MediaBox[0 0 300 50]/Contents 4 0 R/Resources<</Font<</F1<</Type/Font/Subtype/Type1/BaseFont/Helvetica>>>>>>>>endobj " &
             "4 0 obj<</Length " & text.Length & ">>stream" & vbLf & text & vbLf & "endstream endobj trailer<</Root 1 0 R>>" & vbLf & "%%EOF" & vbLf)
-        Choose(file, "Open")
+        Ui.Choose(file, "Open")
         Shows(New Uri(file).AbsoluteUri, Sub() main.OpenAPdfFileToolStripMenuItem.PerformClick())
         Assert.Equal("Hello from a PDF", PageText.Trim())
         Assert.Equal(Path.GetFileName(file), main.TabControl0.SelectedTab.Text)
@@ -234,7 +212,7 @@ Public Class BrowsingTests
 
         Ui.Browser(main).Controls(0).Focus()
         Assert.False(main.ToolStripComboBox1.Focused)
-        GetType(Control).GetMethod("OnKeyUp", Hidden).Invoke(main, {New KeyEventArgs(Keys.F6)})
+        GetType(Control).GetMethod("OnKeyUp", Ui.Hidden).Invoke(main, {New KeyEventArgs(Keys.F6)})
         Assert.True(Ui.Pump(Function() main.ToolStripComboBox1.Focused))
     End Sub
 
@@ -242,8 +220,8 @@ Public Class BrowsingTests
     Private Shared Function Said() As Func(Of String)
         Dim text As String = Nothing
         Ui.OnNextWindow(Sub(box)
-                            text = CStr(Field(box, "msgbox_text"))
-                            Click(box, "OK")
+                            text = CStr(Ui.Field(box, "msgbox_text"))
+                            Ui.Click(box, "OK")
                         End Sub)
         Return Function() text
     End Function
@@ -258,7 +236,7 @@ Public Class BrowsingTests
                                 window.Close()
                             Else
                                 list.SelectedItem = pick
-                                GetType(Control).GetMethod("OnDoubleClick", Hidden).Invoke(list, {EventArgs.Empty})
+                                GetType(Control).GetMethod("OnDoubleClick", Ui.Hidden).Invoke(list, {EventArgs.Empty})
                             End If
                         End Sub)
         opener.PerformClick()

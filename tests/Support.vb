@@ -4,6 +4,8 @@
 ''' </summary>
 Public Module Ui
 
+    Public Const Hidden = BindingFlags.Instance Or BindingFlags.NonPublic
+
     ''' <summary>
     ''' Windows left open when the run ends are disposed here, on the tests' own thread: left to
     ''' the finalizer, Mono's toolbar combo box throws while the test domain unloads.
@@ -65,6 +67,27 @@ Public Module Ui
                                    End If
                                End Sub
         timer.Start()
+    End Sub
+
+    Public Function Click(ByVal window As Window, ByVal button As String) As Button
+        Dim found = window.Controls.OfType(Of Button)().First(Function(b) b.Text = button)
+        found.PerformClick()
+        Return found
+    End Function
+
+    Public Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Return owner.GetType().GetField(name, Hidden).GetValue(owner)
+    End Function
+
+    ''' <summary>Answers Mono's file dialog: the file name goes into its editable combo box.</summary>
+    Public Sub Choose(ByVal file As String, ByVal button As String)
+        Ui.OnNextWindow(Sub(dialog)
+                            ' Mono's dialog lists its folder on a thread, which fails if the dialog closes first.
+                            Dim folder = Field(dialog.Controls.OfType(Of ListView)().Single(), "vfs")
+                            Ui.Pump(Function() Not If(CType(Field(folder, "worker"), Threading.Thread)?.IsAlive, False))
+                            dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                            Click(dialog, button)
+                        End Sub)
     End Sub
 End Module
 

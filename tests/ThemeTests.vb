@@ -4,10 +4,6 @@ Public Class ThemeTests
         Return Global.WindowsApplication2.My.MyProject.Forms
     End Function
 
-    Private Shared Function ButtonOf(ByVal window As Control, ByVal text As String) As Button
-        Return window.Controls.OfType(Of Button).First(Function(b) b.Text = text)
-    End Function
-
     <Fact>
     Public Sub AboutBoxShowsTheProgramsFactsAndOkClosesIt()
         Dim main = Ui.MainWindow()
@@ -28,7 +24,7 @@ Public Class ThemeTests
         Dim theme = Forms().Form2
         theme.Show()
         theme.ColorDialog1.Color = Color.Red
-        Ui.OnNextWindow(Sub(dialog) ButtonOf(dialog, "OK").PerformClick())
+        Ui.OnNextWindow(Sub(dialog) Ui.Click(dialog, "OK"))
         theme.Button16.PerformClick()
         Assert.Equal(Color.Red.ToArgb(), main.BackColor.ToArgb())
     End Sub
@@ -43,7 +39,7 @@ Public Class ThemeTests
         Forms().Dialog1.Button1.PerformClick()
         Dim picker = Application.OpenForms.OfType(Of Form3).Single()
         Assert.False(Forms().Dialog1.Visible)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(picker.PictureBox9, {EventArgs.Empty})
+        GetType(Control).GetMethod("OnClick", Ui.Hidden).Invoke(picker.PictureBox9, {EventArgs.Empty})
         Assert.NotNull(picker.BackgroundImage)
         Assert.NotNull(main.BackgroundImage)
         Assert.NotNull(theme.BackgroundImage)
@@ -59,10 +55,7 @@ Public Class ThemeTests
             bitmap.Save(picture, Imaging.ImageFormat.Png)
         End Using
         theme.Button15.PerformClick()
-        Ui.OnNextWindow(Sub(dialog)
-                            dialog.Controls.OfType(Of ComboBox).First(Function(c) c.Text = "OpenFileDialog1").Text = picture
-                            ButtonOf(dialog, "Open").PerformClick()
-                        End Sub)
+        Ui.Choose(picture, "Open")
         Forms().Dialog1.Button2.PerformClick()
         Assert.Equal(New Size(7, 5), main.BackgroundImage.Size)
         Assert.Equal(New Size(7, 5), theme.BackgroundImage.Size)
