@@ -732,6 +732,7 @@ Partial Class Form
         Me.Controls.Add(Me.TabControl0)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.Name = "Form"
         Me.Text = "Dalvanex Browser 5.0"
         Me.ToolStrip1.ResumeLayout(False)

@@ -210,9 +210,11 @@ Public Class BrowsingTests
         Assert.Equal(FormBorderStyle.Sizable, main.FormBorderStyle)
         Assert.False(main.TopMost OrElse main.ToolStripStatusLabel3.Visible)
 
-        Ui.Browser(main).Controls(0).Focus()
+        Dim page = Ui.Browser(main).Controls(0)
+        page.Focus()
         Assert.False(main.ToolStripComboBox1.Focused)
-        GetType(Control).GetMethod("OnKeyUp", Ui.Hidden).Invoke(main, {New KeyEventArgs(Keys.F6)})
+        ' F6 comes up on the page, as a key arrives: WM_KEYUP to the control that has the focus.
+        GetType(Control).GetMethod("WndProc", Ui.Hidden).Invoke(page, {Message.Create(page.Handle, &H101, New IntPtr(Keys.F6), IntPtr.Zero)})
         Assert.True(Ui.Pump(Function() main.ToolStripComboBox1.Focused))
     End Sub
 
