@@ -39,6 +39,15 @@ Public Class WebBrowser
         baseSize = box.Font.Size
     End Sub
 
+    ''' <summary>
+    ''' Mono's multiline TextBox goes back to the height last set on it, not the one docking gave it,
+    ''' when its handle is made or its font changes (a new tab, a zoom): so the height is set too.
+    ''' </summary>
+    Protected Overrides Sub OnResize(ByVal e As EventArgs)
+        MyBase.OnResize(e)
+        box.Height = ClientSize.Height
+    End Sub
+
     Protected Overrides ReadOnly Property DefaultSize As Size
         Get
             Return New Size(100, 100)
