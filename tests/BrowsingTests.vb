@@ -80,7 +80,7 @@ Public Class BrowsingTests
     End Sub
 
     <Fact>
-    Public Sub BookmarkAddsTheLoadedPageSavesAndSaysSo()
+    Public Sub BookmarkAddsTheLoadedPageSavesAndSaysSoAndTheSettingsComeBackAfterReload()
         Dim message = Said()
         ' A new tab whose home page has not arrived yet (this thread shows it only once it pumps
         ' messages) has no page: nothing is bookmarked.
@@ -94,8 +94,13 @@ Public Class BrowsingTests
         Shows(page)
         main.ToolStripButton10.PerformClick()
         Assert.Equal(page & " Has Been Bookmarked!", message())
+        ' What was saved comes back at the next start: the bookmark, the history, Home as it was set
+        ' and RvrLogin still at its default.
         Settings.Reload()
         Assert.Equal({page}, Settings.Bookmarks.Cast(Of String))
+        Assert.Contains(page, Settings.History.Cast(Of String))
+        Assert.Equal(page, Settings.Home)
+        Assert.Equal(Settings.Properties("RvrLogin").DefaultValue, Settings.RvrLogin)
     End Sub
 
     <Fact>

@@ -33,14 +33,18 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' Closes every open window, resets My.Settings and shows the default instance of Form, as the
-    ''' application framework does, once its first tab is there.
+    ''' Closes every open window, starts My.Settings as at the program's first start (the tests' own
+    ''' settings file removed: Mono's Reset saves the defaults, which are then no longer defaults) and
+    ''' shows the default instance of Form, as the application framework does, once its first tab is there.
     ''' </summary>
     Public Function MainWindow() As Form
         ' An answer that a failed test left waiting must not answer this test's windows.
         If pending IsNot Nothing Then pending.Stop()
         CloseAll()
-        Global.WindowsApplication2.My.Settings.Reset()
+        For Each saved In Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)).GetFiles("user.config", SearchOption.AllDirectories)
+            If saved.FullName.Contains("WindowsApplication2.Tests") Then saved.Delete()
+        Next
+        Global.WindowsApplication2.My.Settings.Reload()
         Dim main = Global.WindowsApplication2.My.MyProject.Forms.Form
         main.Show()
         Pump(Function() main.TabControl0.TabPages.Count = 1)
