@@ -27,8 +27,8 @@ Partial Public Class Form
     End Enum
 
     ''' <summary>
-    ''' History added in Done and in the address box reaches disk only here, so it persists only
-    ''' through a normal close.
+    ''' History added in Done and in the address box reaches disk here, or on Exit, which saves it
+    ''' itself since it skips this.
     ''' </summary>
     Private Sub Form_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         My.Settings.Save()
@@ -70,15 +70,15 @@ Partial Public Class Form
 
     End Sub
     ''' <summary>
-    ''' Shared by every tab's browser. It reads the selected tab rather than sender, so a background
-    ''' tab finishing a load refreshes the address box and title from whichever tab is selected.
+    ''' Shared by every tab's browser. The loaded tab (sender) gets its title, history entry and
+    ''' context menu; the address box, window title and status bar show whichever tab is selected.
     ''' DocumentCompleted can fire more than once per page, once per frame, and each firing runs all
     ''' of this.
     ''' </summary>
     Private Sub Done(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
         Try
             Me.ToolStripComboBox1.Text = CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Url.ToString
-            Me.TabControl0.SelectedTab.Text = CType(TabControl0.SelectedTab.Controls(0), WebBrowser).DocumentTitle
+            CType(sender, WebBrowser).Parent.Text = CType(sender, WebBrowser).DocumentTitle
             Me.Text = CType(TabControl0.SelectedTab.Controls(0), WebBrowser).DocumentTitle + " | Dalvanex Browser 5.0 "
             ' A blank page shows the bare window title instead of an empty document title followed
             ' by the suffix.
@@ -89,12 +89,12 @@ Partial Public Class Form
             Me.ToolStripProgressBar1.Value = 0
             ' A URL enters history only when the status text is exactly "Done"; any other status
             ' text leaves it out.
-            If ToolStripStatusLabel1.Text = "Done" Then
-                My.Settings.History.Add(CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Url.ToString)
+            If CType(sender, WebBrowser).StatusText = "Done" Then
+                My.Settings.History.Add(CType(sender, WebBrowser).Url.ToString)
             End If
             ' Set on every completion, so a new tab's browser has the shared context menu only
             ' after its first load.
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ContextMenuStrip = ContextMenu1
+            CType(sender, WebBrowser).ContextMenuStrip = ContextMenu1
         Catch ex As Exception
         End Try
     End Sub
@@ -442,10 +442,10 @@ Partial Public Class Form
         End If
     End Sub
     ''' <summary>
-    ''' End stops the process at once without raising FormClosed, so Form_FormClosed does not run
-    ''' and unsaved My.Settings changes are not written.
+    ''' End stops the process at once without raising FormClosed, so My.Settings is saved here first.
     ''' </summary>
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        My.Settings.Save()
         End
     End Sub
 
@@ -460,8 +460,8 @@ Partial Public Class Form
             History.ListBox1.Items.Add(Me.ToolStripComboBox1.Text)
         End If
 
-        If (e.KeyCode = Keys.Control + Keys.Enter) Then
-            If (Not Me.ToolStripComboBox1.Text.StartsWith("http://") And Me.ToolStripComboBox1.Text = "http://" + Me.ToolStripComboBox1.Text) Then
+        If (e.KeyData = Keys.Control + Keys.Enter) Then
+            If (Not Me.ToolStripComboBox1.Text.StartsWith("http://")) Then
                 CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("http://" + Me.ToolStripComboBox1.Text)
             End If
         End If
@@ -475,6 +475,8 @@ Partial Public Class Form
     Private Sub ChangeHomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The current home page is offered as the default text.
         Dim inp = InputBox("Please Enter Home Page URL", "Dalvanex Browser 5.0", My.Settings.Home)
+        ' Cancel gives an empty string, which leaves the home page as it was.
+        If inp = "" Then Return
         My.Settings.Home = inp
         My.Settings.Save()
     End Sub
@@ -585,6 +587,8 @@ Partial Public Class Form
 
     Private Sub ChangeHomePageToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeHomePageToolStripMenuItem1.Click
         Dim inp = InputBox("Please Enter Home Page URL", "Dalvanex Browser 5.0", My.Settings.Home)
+        ' Cancel gives an empty string, which leaves the home page as it was.
+        If inp = "" Then Return
         My.Settings.Home = inp
         My.Settings.Save()
     End Sub
@@ -611,14 +615,13 @@ Partial Public Class Form
     Private Sub TakeScreenshotToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TakeScreenshotToolStripMenuItem.Click
 
         Dim page = CType(TabControl0.SelectedTab.Controls(0), WebBrowser)
-        Dim bmp As New Bitmap(page.ClientSize.Width, page.ClientSize.Height)
-        Dim g As Graphics = Graphics.FromImage(bmp)
-
-        ' CopyFromScreen copies pixels from the screen, so any window overlapping that rectangle
-        ' ends up in the image.
-        g.CopyFromScreen(page.PointToScreen(New Point(0, 0)), New Point(0, 0), page.ClientSize)
-        ' Fixed path: each screenshot overwrites the previous one.
-        bmp.Save("c:\screenshot.jpg")
+        Using bmp As New Bitmap(page.ClientSize.Width, page.ClientSize.Height), g As Graphics = Graphics.FromImage(bmp)
+            ' CopyFromScreen copies pixels from the screen, so any window overlapping that rectangle
+            ' ends up in the image.
+            g.CopyFromScreen(page.PointToScreen(New Point(0, 0)), New Point(0, 0), page.ClientSize)
+            ' Fixed path: each screenshot overwrites the previous one.
+            bmp.Save("c:\screenshot.jpg")
+        End Using
         System.Windows.Forms.MessageBox.Show("Screen Shot Saved! in C:/", "Save the current screen")
 
     End Sub

@@ -36,7 +36,7 @@ Partial Class Form2
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
+        Me.OpenFileDialog1.FileName = ""
         '
         'Button16
         '

@@ -4,8 +4,7 @@ Public Class Form2
 
     Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
         ColorDialog1.FullOpen = True
-        ColorDialog1.ShowDialog()
-        My.Forms.Form.BackColor = ColorDialog1.Color
+        If ColorDialog1.ShowDialog() = DialogResult.OK Then My.Forms.Form.BackColor = ColorDialog1.Color
     End Sub
 
     Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click

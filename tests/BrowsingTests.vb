@@ -112,6 +112,9 @@ Public Class BrowsingTests
                         End Sub)
         main.ChangeHomePageToolStripMenuItem1.PerformClick()
         Assert.Equal(home, Settings.Home)
+        Ui.OnNextWindow(Sub(box) Ui.Click(box, "Cancel"))
+        main.ChangeHomePageToolStripMenuItem1.PerformClick()
+        Assert.Equal(home, Settings.Home)
 
         For Each opener As ToolStripItem In {main.ToolStripButton4, main.NewTabToolStripMenuItem, main.NewTabToolStripMenuItem1}
             Dim count = main.TabControl0.TabCount

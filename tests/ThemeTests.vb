@@ -27,14 +27,20 @@ Public Class ThemeTests
         Ui.OnNextWindow(Sub(dialog) Ui.Click(dialog, "OK"))
         theme.Button16.PerformClick()
         Assert.Equal(Color.Red.ToArgb(), main.BackColor.ToArgb())
+        ' Cancel leaves the colour as it was.
+        theme.ColorDialog1.Color = Color.Blue
+        Ui.OnNextWindow(Sub(dialog) Ui.Click(dialog, "Cancel"))
+        theme.Button16.PerformClick()
+        Assert.Equal(Color.Red.ToArgb(), main.BackColor.ToArgb())
     End Sub
 
     <Fact>
-    Public Sub BuiltInPictureSetsThePickerMainAndThemeBackgrounds()
+    Public Sub ThemeChangerOpensOnItsDefaultPictureAndABuiltInPictureSetsThePickerMainAndThemeBackgrounds()
         Dim main = Ui.MainWindow()
         Dim theme = Forms().Form2
         theme.Show()
-        Assert.Null(main.BackgroundImage)
+        Dim start = {main.BackgroundImage, theme.BackgroundImage}
+        Assert.DoesNotContain(Nothing, start)
         theme.Button15.PerformClick()
         Forms().Dialog1.Button1.PerformClick()
         Dim picker = Application.OpenForms.OfType(Of Form3).Single()
@@ -43,6 +49,7 @@ Public Class ThemeTests
         Assert.NotNull(picker.BackgroundImage)
         Assert.NotNull(main.BackgroundImage)
         Assert.NotNull(theme.BackgroundImage)
+        Assert.Empty(start.Intersect({main.BackgroundImage, theme.BackgroundImage}))
     End Sub
 
     <Fact>
