@@ -14,7 +14,7 @@ Public Class Bookmarks
 
     Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
         If ListBox1.SelectedItem IsNot Nothing Then
-            CType(Form.TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(ListBox1.SelectedItem.ToString)
+            CType(Form.TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(ListBox1.SelectedItem.ToString)
             Me.Close()
         End If
     End Sub

@@ -73,9 +73,9 @@ Partial Class Form
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.TabControl0 = New System.Windows.Forms.TabControl()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.RichTextBox1 = New System.Windows.Forms.RichTextBox()
-        Me.ContextMenu1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.NewTabToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.CloseTabToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.CutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -94,7 +94,7 @@ Partial Class Form
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStrip1.SuspendLayout()
         Me.Panel1.SuspendLayout()
-        Me.ContextMenu1.SuspendLayout()
+        Me.ContextMenuStrip1.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -584,16 +584,16 @@ Partial Class Form
         Me.Panel1.TabIndex = 30
         Me.Panel1.Visible = False
         '
-        'TabControl0
+        'TabControl1
         '
-        Me.TabControl0.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.TabControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.TabControl0.Location = New System.Drawing.Point(1, 61)
-        Me.TabControl0.Name = "TabControl0"
-        Me.TabControl0.SelectedIndex = 0
-        Me.TabControl0.Size = New System.Drawing.Size(1017, 671)
-        Me.TabControl0.TabIndex = 34
+        Me.TabControl1.Location = New System.Drawing.Point(1, 61)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(1017, 671)
+        Me.TabControl1.TabIndex = 34
         '
         'RichTextBox1
         '
@@ -607,11 +607,11 @@ Partial Class Form
         Me.RichTextBox1.Text = ""
         Me.RichTextBox1.Visible = False
         '
-        'ContextMenu1
+        'ContextMenuStrip1
         '
-        Me.ContextMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewTabToolStripMenuItem1, Me.CloseTabToolStripMenuItem1, Me.CutToolStripMenuItem, Me.CopyToolStripMenuItem, Me.PasteToolStripMenuItem, Me.SelectAllToolStripMenuItem})
-        Me.ContextMenu1.Name = "ContextMenuStrip1"
-        Me.ContextMenu1.Size = New System.Drawing.Size(124, 136)
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewTabToolStripMenuItem1, Me.CloseTabToolStripMenuItem1, Me.CutToolStripMenuItem, Me.CopyToolStripMenuItem, Me.PasteToolStripMenuItem, Me.SelectAllToolStripMenuItem})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(124, 136)
         '
         'NewTabToolStripMenuItem1
         '
@@ -729,7 +729,7 @@ Partial Class Form
         Me.Controls.Add(Me.Button17)
         Me.Controls.Add(Me.Button5)
         Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.TabControl0)
+        Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.KeyPreview = True
@@ -738,7 +738,7 @@ Partial Class Form
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
         Me.Panel1.ResumeLayout(False)
-        Me.ContextMenu1.ResumeLayout(False)
+        Me.ContextMenuStrip1.ResumeLayout(False)
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()
         Me.ResumeLayout(False)
@@ -778,9 +778,9 @@ Partial Class Form
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Button5 As System.Windows.Forms.Button
-    Friend WithEvents TabControl0 As System.Windows.Forms.TabControl
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
-    Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents NewTabToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CloseTabToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

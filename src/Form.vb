@@ -46,15 +46,15 @@ Partial Public Class Form
             brws.Dock = DockStyle.Fill
             tab.Text = "tab"
             tab.Controls.Add(brws)
-            Me.TabControl0.TabPages.Add(tab)
+            Me.TabControl1.TabPages.Add(tab)
             ' The new tab is selected first so the following lines can reach its browser through
             ' SelectedTab.
-            Me.TabControl0.SelectedTab = tab
+            Me.TabControl1.SelectedTab = tab
             ' Handlers are attached before Navigate so the home page's first ProgressChanged and
             ' DocumentCompleted are not missed.
-            AddHandler CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ProgressChanged, AddressOf Loading
-            AddHandler CType(TabControl0.SelectedTab.Controls(0), WebBrowser).DocumentCompleted, AddressOf Done
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.Home)
+            AddHandler CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ProgressChanged, AddressOf Loading
+            AddHandler CType(TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentCompleted, AddressOf Done
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.Home)
         Catch ex As Exception
         End Try
         ' Works on wb, not on a tab's browser. Any exception ends the block, so each later step
@@ -77,15 +77,15 @@ Partial Public Class Form
     ''' </summary>
     Private Sub Done(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
         Try
-            Me.ToolStripComboBox1.Text = CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Url.ToString
+            Me.ToolStripComboBox1.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Url.ToString
             CType(sender, WebBrowser).Parent.Text = CType(sender, WebBrowser).DocumentTitle
-            Me.Text = CType(TabControl0.SelectedTab.Controls(0), WebBrowser).DocumentTitle + " | Dalvanex Browser 5.0 "
+            Me.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentTitle + " | Dalvanex Browser 5.0 "
             ' A blank page shows the bare window title instead of an empty document title followed
             ' by the suffix.
             If Me.ToolStripComboBox1.Text = "about:blank" Then
                 Me.Text = "Dalvanex Browser 5.0"
             End If
-            Me.ToolStripStatusLabel1.Text = CType(TabControl0.SelectedTab.Controls(0), WebBrowser).StatusText
+            Me.ToolStripStatusLabel1.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).StatusText
             Me.ToolStripProgressBar1.Value = 0
             ' A URL enters history only when the status text is exactly "Done"; any other status
             ' text leaves it out.
@@ -94,17 +94,17 @@ Partial Public Class Form
             End If
             ' Set on every completion, so a new tab's browser has the shared context menu only
             ' after its first load.
-            CType(sender, WebBrowser).ContextMenuStrip = ContextMenu1
+            CType(sender, WebBrowser).ContextMenuStrip = ContextMenuStrip1
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).GoBack()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).GoBack()
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        TabControl0.Controls.Remove(Me.TabControl0.SelectedTab)
+        TabControl1.Controls.Remove(Me.TabControl1.SelectedTab)
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -133,43 +133,43 @@ Partial Public Class Form
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.facebook.com/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.facebook.com/")
     End Sub
 
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.youtube.com/?gl=IN&tab=w1")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.youtube.com/?gl=IN&tab=w1")
     End Sub
 
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://twitter.com/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://twitter.com/")
     End Sub
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://plus.google.com/u/0/getstarted?fww=1")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://plus.google.com/u/0/getstarted?fww=1")
     End Sub
 
     Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://mail.google.com/mail/#inbox")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://mail.google.com/mail/#inbox")
     End Sub
 
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.yahoomail.com/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.yahoomail.com/")
     End Sub
 
     Private Sub PictureBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://login.live.com/login.srf?wa=wsignin1.0&rpsnv=12&ct=1388326940&rver=6.4.6456.0&wp=MBI&wreply=http:%2F%2Fmail.live.com%2Fdefault.aspx&lc=1033&id=64855&mkt=en-us&cbcxt=mai&snsc=1")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://login.live.com/login.srf?wa=wsignin1.0&rpsnv=12&ct=1388326940&rver=6.4.6456.0&wp=MBI&wreply=http:%2F%2Fmail.live.com%2Fdefault.aspx&lc=1033&id=64855&mkt=en-us&cbcxt=mai&snsc=1")
     End Sub
 
     Private Sub PictureBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.flickr.com/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.flickr.com/")
     End Sub
 
     Private Sub PictureBox9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.google.co.in/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.google.co.in/")
     End Sub
 
     Private Sub PictureBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("http://203.0.113.10:8080")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://203.0.113.10:8080")
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -200,7 +200,7 @@ Partial Public Class Form
 
     Private Sub ComboBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(ToolStripComboBox1.Text)
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(ToolStripComboBox1.Text)
 
         End If
 
@@ -219,26 +219,26 @@ Partial Public Class Form
     ''' nothing when there is no earlier page.
     ''' </summary>
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).GoBack()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).GoBack()
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
 
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).GoHome()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).GoHome()
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Refresh()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Refresh()
         Me.Visible = True
     End Sub
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).GoHome()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).GoHome()
         Me.Visible = True
 
     End Sub
 
     Private Sub PageInfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ShowPropertiesDialog()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ShowPropertiesDialog()
         Me.Visible = True
     End Sub
 
@@ -254,11 +254,11 @@ Partial Public Class Form
             brws.Dock = DockStyle.Fill
             tab.Text = "tab"
             tab.Controls.Add(brws)
-            Me.TabControl0.TabPages.Add(tab)
-            Me.TabControl0.SelectedTab = tab
-            AddHandler CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ProgressChanged, AddressOf Loading
-            AddHandler CType(TabControl0.SelectedTab.Controls(0), WebBrowser).DocumentCompleted, AddressOf Done
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.Home)
+            Me.TabControl1.TabPages.Add(tab)
+            Me.TabControl1.SelectedTab = tab
+            AddHandler CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ProgressChanged, AddressOf Loading
+            AddHandler CType(TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentCompleted, AddressOf Done
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.Home)
         Catch ex As Exception
         End Try
     End Sub
@@ -271,46 +271,46 @@ Partial Public Class Form
             brws.Dock = DockStyle.Fill
             tab.Text = "tab"
             tab.Controls.Add(brws)
-            Me.TabControl0.TabPages.Add(tab)
-            Me.TabControl0.SelectedTab = tab
-            AddHandler CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ProgressChanged, AddressOf Loading
-            AddHandler CType(TabControl0.SelectedTab.Controls(0), WebBrowser).DocumentCompleted, AddressOf Done
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.Home)
+            Me.TabControl1.TabPages.Add(tab)
+            Me.TabControl1.SelectedTab = tab
+            AddHandler CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ProgressChanged, AddressOf Loading
+            AddHandler CType(TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentCompleted, AddressOf Done
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.Home)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub CloseTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseTabToolStripMenuItem.Click
-        TabControl0.Controls.Remove(Me.TabControl0.SelectedTab)
+        TabControl1.Controls.Remove(Me.TabControl1.SelectedTab)
     End Sub
 
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        TabControl0.Controls.Remove(Me.TabControl0.SelectedTab)
+        TabControl1.Controls.Remove(Me.TabControl1.SelectedTab)
     End Sub
 
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.facebook.com/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.facebook.com/")
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.youtube.com/?gl=IN&tab=w1")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.youtube.com/?gl=IN&tab=w1")
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://twitter.com/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://twitter.com/")
     End Sub
 
     Private Sub Button10_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://plus.google.com/u/0/getstarted?fww=1")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://plus.google.com/u/0/getstarted?fww=1")
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://mail.google.com/mail/#inbox")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://mail.google.com/mail/#inbox")
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.yahoomail.com/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.yahoomail.com/")
     End Sub
 
     ''' <summary>
@@ -321,19 +321,19 @@ Partial Public Class Form
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://login.live.com/login.srf?wa=wsignin1.0&rpsnv=12&ct=1388326940&rver=6.4.6456.0&wp=MBI&wreply=http:%2F%2Fmail.live.com%2Fdefault.aspx&lc=1033&id=64855&mkt=en-us&cbcxt=mai&snsc=1")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://login.live.com/login.srf?wa=wsignin1.0&rpsnv=12&ct=1388326940&rver=6.4.6456.0&wp=MBI&wreply=http:%2F%2Fmail.live.com%2Fdefault.aspx&lc=1033&id=64855&mkt=en-us&cbcxt=mai&snsc=1")
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.flickr.com/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://www.flickr.com/")
     End Sub
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.google.co.in/")
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.google.co.in/")
     End Sub
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.RvrLogin)
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.RvrLogin)
     End Sub
 
     ''' <summary>
@@ -360,7 +360,7 @@ Partial Public Class Form
     ''' The status bar's Zoom items, each zooming the selected tab by the percent it shows.
     ''' </summary>
     Private Sub ZoomPercent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click, ToolStripMenuItem4.Click, ToolStripMenuItem3.Click, ToolStripMenuItem2.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ActiveXInstance.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_DONTPROMPTUSER, CInt(Val(sender.Text)), Nothing)
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ActiveXInstance.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, ExecOpt.OLECMDEXECOPT_DONTPROMPTUSER, CInt(Val(sender.Text)), Nothing)
     End Sub
 
     Private Sub ToolStripButton1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton1.MouseHover
@@ -380,23 +380,23 @@ Partial Public Class Form
     End Sub
 
     Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).GoForward()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).GoForward()
     End Sub
 
     Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
         Try
             ' If the tab has no Url yet, the exception is swallowed and nothing is bookmarked or
             ' shown.
-            My.Settings.Bookmarks.Add(CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Url.ToString)
+            My.Settings.Bookmarks.Add(CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Url.ToString)
             ' Saved at once so the bookmark survives even when the program is left through Exit.
             My.Settings.Save()
-            MsgBox(CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Url.ToString + " Has Been Bookmarked!", , "Dalvanex Browser 5.0 ")
+            MsgBox(CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Url.ToString + " Has Been Bookmarked!", , "Dalvanex Browser 5.0 ")
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        TabControl0.Controls.Remove(Me.TabControl0.SelectedTab)
+        TabControl1.Controls.Remove(Me.TabControl1.SelectedTab)
     End Sub
 
     ''' <summary>
@@ -414,11 +414,11 @@ Partial Public Class Form
     End Sub
 
     Private Sub PrintPageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintPageToolStripMenuItem.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ShowPrintDialog()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ShowPrintDialog()
     End Sub
 
     Private Sub PackPageIntoFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PackPageIntoFileToolStripMenuItem.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ShowSaveAsDialog()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ShowSaveAsDialog()
     End Sub
 
     Private Sub DalvanexDesktopWidgetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -438,7 +438,7 @@ Partial Public Class Form
         My.Settings.History.Add(Me.ToolStripComboBox1.Text)
         ' Only this one exact address navigates on click; any other text waits for Enter or Go.
         If (Me.ToolStripComboBox1.Text = "https://www.facebook.com/ExamplePage") Then
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.facebook.com/ExamplePage")
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.facebook.com/ExamplePage")
         End If
     End Sub
     ''' <summary>
@@ -455,14 +455,14 @@ Partial Public Class Form
     ''' </summary>
     Private Sub ToolStripComboBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ToolStripComboBox1.KeyDown
         If (e.KeyCode = Keys.Enter) Then
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(Me.ToolStripComboBox1.Text)
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(Me.ToolStripComboBox1.Text)
 
             History.ListBox1.Items.Add(Me.ToolStripComboBox1.Text)
         End If
 
         If (e.KeyData = Keys.Control + Keys.Enter) Then
             If (Not Me.ToolStripComboBox1.Text.StartsWith("http://")) Then
-                CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate("http://" + Me.ToolStripComboBox1.Text)
+                CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate("http://" + Me.ToolStripComboBox1.Text)
             End If
         End If
     End Sub
@@ -485,7 +485,7 @@ Partial Public Class Form
         RichTextBox1.Show()
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl0.SelectedIndexChanged
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
 
     End Sub
 
@@ -514,19 +514,19 @@ Partial Public Class Form
     ''' handlers has a Try.
     ''' </summary>
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Document.ExecCommand("Cut", False, Microsoft.VisualBasic.VariantType.Null)
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Document.ExecCommand("Cut", False, Microsoft.VisualBasic.VariantType.Null)
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Document.ExecCommand("copy", False, Microsoft.VisualBasic.VariantType.Null)
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Document.ExecCommand("copy", False, Microsoft.VisualBasic.VariantType.Null)
     End Sub
 
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Document.ExecCommand("paste", False, Microsoft.VisualBasic.VariantType.Null)
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Document.ExecCommand("paste", False, Microsoft.VisualBasic.VariantType.Null)
     End Sub
 
     Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Document.ExecCommand("SelectAll", False, Microsoft.VisualBasic.VariantType.Null)
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Document.ExecCommand("SelectAll", False, Microsoft.VisualBasic.VariantType.Null)
     End Sub
 
     Private Sub NewTabToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewTabToolStripMenuItem1.Click
@@ -537,11 +537,11 @@ Partial Public Class Form
             brws.Dock = DockStyle.Fill
             tab.Text = "tab"
             tab.Controls.Add(brws)
-            Me.TabControl0.TabPages.Add(tab)
-            Me.TabControl0.SelectedTab = tab
-            AddHandler CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ProgressChanged, AddressOf Loading
-            AddHandler CType(TabControl0.SelectedTab.Controls(0), WebBrowser).DocumentCompleted, AddressOf Done
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.Home)
+            Me.TabControl1.TabPages.Add(tab)
+            Me.TabControl1.SelectedTab = tab
+            AddHandler CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ProgressChanged, AddressOf Loading
+            AddHandler CType(TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentCompleted, AddressOf Done
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(My.Settings.Home)
         Catch ex As Exception
         End Try
     End Sub
@@ -555,13 +555,13 @@ Partial Public Class Form
         Try
             Me.ToolStripProgressBar1.Maximum = e.MaximumProgress
             Me.ToolStripProgressBar1.Value = e.CurrentProgress
-            Me.ToolStripStatusLabel1.Text = CType(TabControl0.SelectedTab.Controls(0), WebBrowser).StatusText
+            Me.ToolStripStatusLabel1.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).StatusText
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub CloseTabToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseTabToolStripMenuItem1.Click
-        TabControl0.Controls.Remove(Me.TabControl0.SelectedTab)
+        TabControl1.Controls.Remove(Me.TabControl1.SelectedTab)
     End Sub
 
     Private Sub ChangeThemeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeThemeToolStripMenuItem1.Click
@@ -577,11 +577,11 @@ Partial Public Class Form
     End Sub
 
     Private Sub PageInfoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageInfoToolStripMenuItem1.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).ShowPropertiesDialog()
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).ShowPropertiesDialog()
     End Sub
 
     Private Sub ViewPageSourceToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewPageSourceToolStripMenuItem1.Click
-        RichTextBox1.Text = CType(TabControl0.SelectedTab.Controls(0), WebBrowser).DocumentText
+        RichTextBox1.Text = CType(TabControl1.SelectedTab.Controls(0), WebBrowser).DocumentText
         RichTextBox1.Show()
     End Sub
 
@@ -607,14 +607,14 @@ Partial Public Class Form
         End If
 
         Try
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(New Uri(address))
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(New Uri(address))
         Catch obj1 As UriFormatException
         End Try
     End Sub
 
     Private Sub TakeScreenshotToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TakeScreenshotToolStripMenuItem.Click
 
-        Dim page = CType(TabControl0.SelectedTab.Controls(0), WebBrowser)
+        Dim page = CType(TabControl1.SelectedTab.Controls(0), WebBrowser)
         Using bmp As New Bitmap(page.ClientSize.Width, page.ClientSize.Height), g As Graphics = Graphics.FromImage(bmp)
             ' CopyFromScreen copies pixels from the screen, so any window overlapping that rectangle
             ' ends up in the image.
@@ -642,7 +642,7 @@ Partial Public Class Form
         If ofd.FileName <> "" Then
             ' Navigates straight to the local path; how the file shows depends on what the browser
             ' control can open.
-            CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(ofd.FileName)
+            CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(ofd.FileName)
         End If
 
     End Sub
@@ -718,7 +718,7 @@ Partial Public Class Form
     End Sub
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
-        CType(TabControl0.SelectedTab.Controls(0), WebBrowser).Navigate(Me.ToolStripComboBox1.Text)
+        CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(Me.ToolStripComboBox1.Text)
     End Sub
 
 End Class

@@ -41,7 +41,7 @@ Public Class BrowsingTests
         Dim beta = server.Page("b.html", "Beta", "<p>Second</p>")
         Shows(alpha, Sub() Enter(alpha))
         Assert.Equal("Hello world", PageText)
-        Assert.Equal("Alpha & co", main.TabControl0.SelectedTab.Text)
+        Assert.Equal("Alpha & co", main.TabControl1.SelectedTab.Text)
         Assert.Equal("Alpha & co | Dalvanex Browser 5.0 ", main.Text)
         Assert.Equal("Done", main.ToolStripStatusLabel1.Text)
         Assert.Equal(server.Bodies("/a.html").Length, main.ToolStripProgressBar1.Maximum)
@@ -52,7 +52,7 @@ Public Class BrowsingTests
         main.ToolStripComboBox1.Text = beta.Substring("http://".Length)
         Shows(beta, Sub() main.ToolStripButton6.PerformClick())
         Assert.Equal(beta, main.ToolStripComboBox1.Text)
-        Assert.Equal("Beta", main.TabControl0.SelectedTab.Text)
+        Assert.Equal("Beta", main.TabControl1.SelectedTab.Text)
 
         Shows("about:blank", Sub() Enter("about:blank"))
         Assert.Equal("Dalvanex Browser 5.0", main.Text)
@@ -117,18 +117,18 @@ Public Class BrowsingTests
         Assert.Equal(home, Settings.Home)
 
         For Each opener As ToolStripItem In {main.ToolStripButton4, main.NewTabToolStripMenuItem, main.NewTabToolStripMenuItem1}
-            Dim count = main.TabControl0.TabCount
+            Dim count = main.TabControl1.TabCount
             Shows(home, Sub() opener.PerformClick())
-            Assert.Equal(count + 1, main.TabControl0.TabCount)
+            Assert.Equal(count + 1, main.TabControl1.TabCount)
             Assert.Equal("Welcome", PageText)
         Next
         main.ToolStripButton5.PerformClick()
         main.CloseTabToolStripMenuItem1.PerformClick()
-        Assert.Equal(2, main.TabControl0.TabCount)
+        Assert.Equal(2, main.TabControl1.TabCount)
 
         main.NewWindowToolStripMenuItem.PerformClick()
         Dim second = Application.OpenForms.OfType(Of Form)().Single(Function(f) f IsNot main)
-        Assert.True(Ui.Pump(Function() second.TabControl0.TabCount = 1 AndAlso second.ToolStripComboBox1.Text = home))
+        Assert.True(Ui.Pump(Function() second.TabControl1.TabCount = 1 AndAlso second.ToolStripComboBox1.Text = home))
     End Sub
 
     <Fact>
@@ -139,7 +139,7 @@ Public Class BrowsingTests
         Assert.NotEqual("Done", main.ToolStripStatusLabel1.Text)
         Assert.Contains(main.ToolStripStatusLabel1.Text, PageText)
         Assert.StartsWith("https://www.facebook.com/ could not be shown:", PageText)
-        Assert.Equal("This page can't be displayed", main.TabControl0.SelectedTab.Text)
+        Assert.Equal("This page can't be displayed", main.TabControl1.SelectedTab.Text)
         Assert.DoesNotContain("https://www.facebook.com/", Settings.History.Cast(Of String))
     End Sub
 
@@ -148,7 +148,7 @@ Public Class BrowsingTests
         Dim page = server.Page("a.html", "A", "<p>Some words</p>")
         Shows(page, Sub() Enter(page))
         Dim box = CType(Ui.Browser(main).Controls(0), TextBox)
-        Assert.Same(main.ContextMenu1, box.ContextMenuStrip)
+        Assert.Same(main.ContextMenuStrip1, box.ContextMenuStrip)
         Assert.Null(box.ContextMenu)
         main.SelectAllToolStripMenuItem.PerformClick()
         Assert.Equal("Some words", box.SelectedText)
@@ -204,7 +204,7 @@ Public Class BrowsingTests
         Ui.Choose(file, "Open")
         Shows(New Uri(file).AbsoluteUri, Sub() main.OpenAPdfFileToolStripMenuItem.PerformClick())
         Assert.Equal("Hello from a PDF", PageText.Trim())
-        Assert.Equal(Path.GetFileName(file), main.TabControl0.SelectedTab.Text)
+        Assert.Equal(Path.GetFileName(file), main.TabControl1.SelectedTab.Text)
         IO.File.Delete(file)
     End Sub
 
@@ -315,7 +315,7 @@ Public Class BrowsingTests
         main.ToolStripButton4.PerformClick()
         main.ToolStripButton4.PerformClick()
         main.CloseTabToolStripMenuItem.PerformClick()
-        Assert.Equal(2, main.TabControl0.TabCount)
+        Assert.Equal(2, main.TabControl1.TabCount)
     End Sub
 
     <Fact>

@@ -47,12 +47,12 @@ Public Module Ui
         Global.WindowsApplication2.My.Settings.Reload()
         Dim main = Global.WindowsApplication2.My.MyProject.Forms.Form
         main.Show()
-        Pump(Function() main.TabControl0.TabPages.Count = 1)
+        Pump(Function() main.TabControl1.TabPages.Count = 1)
         Return main
     End Function
 
     Public Function Browser(ByVal main As Form) As WebBrowser
-        Return CType(main.TabControl0.SelectedTab.Controls(0), WebBrowser)
+        Return CType(main.TabControl1.SelectedTab.Controls(0), WebBrowser)
     End Function
 
     ''' <summary>
