@@ -1,6 +1,6 @@
 Partial Public Class Form
     ''' <summary>
-    ''' The class-level tab and brws are hidden by same-named locals in Form1_Load and the new-tab
+    ''' The class-level tab and brws are hidden by same-named locals in Form_Load and the new-tab
     ''' handlers, so these fields are never the ones placed on a tab.
     ''' </summary>
     Dim brws As New WebBrowser
@@ -38,7 +38,7 @@ Partial Public Class Form
     ''' Builds the first tab the same way as the new-tab handlers: exactly one WebBrowser per
     ''' TabPage, at Controls(0), which every other handler casts without checking.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim tab As New TabPage
             Dim brws As New WebBrowser
@@ -184,7 +184,7 @@ Partial Public Class Form
 
     ''' <summary>
     ''' wb is created here but never put on a tab; the tab handlers use the browser in the selected
-    ''' tab, while Form1_Load uses wb.
+    ''' tab, while Form_Load uses wb.
     ''' </summary>
     Public Sub New()
         InitializeComponent()
@@ -243,7 +243,7 @@ Partial Public Class Form
     End Sub
 
     ''' <summary>
-    ''' Same steps as Form1_Load and the other new-tab handlers; a change to tab setup has to be
+    ''' Same steps as Form_Load and the other new-tab handlers; a change to tab setup has to be
     ''' made in every copy.
     ''' </summary>
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
@@ -403,7 +403,7 @@ Partial Public Class Form
     ''' Only this fixed install path is checked; Skype installed anywhere else is reported as not
     ''' installed.
     ''' </summary>
-    Private Sub Button55_Click_(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button55.Click
+    Private Sub Button55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button55.Click
         Dim file As New System.IO.FileInfo("C:\Program Files\Skype\Phone\Skype.exe")
         If (file.Exists) Then
             Shell("C:\Program Files\Skype\Phone\Skype.exe")
@@ -593,8 +593,8 @@ Partial Public Class Form
         My.Settings.Save()
     End Sub
 
-    Private Sub Navigate(ByVal address As [String])
-        If [String].IsNullOrEmpty(address) Then
+    Private Sub Navigate(ByVal address As String)
+        If String.IsNullOrEmpty(address) Then
             Return
         End If
 
@@ -608,7 +608,7 @@ Partial Public Class Form
 
         Try
             CType(TabControl1.SelectedTab.Controls(0), WebBrowser).Navigate(New Uri(address))
-        Catch obj1 As UriFormatException
+        Catch ex As UriFormatException
         End Try
     End Sub
 
@@ -648,9 +648,9 @@ Partial Public Class Form
     End Sub
     Private Declare Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndIntertAfter As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
     Private Declare Function GetSystemMetrics Lib "user32.dll" (ByVal Which As Integer) As Integer
-    Private Sub Form1_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub Form_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
 
-        If (e.KeyValue = 117) Then
+        If (e.KeyCode = Keys.F6) Then
             ToolStripComboBox1.Focus()
         End If
 

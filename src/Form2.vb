@@ -29,7 +29,7 @@ Public Class Form2
         Me.BackgroundImage = Image.FromFile(Me.OpenFileDialog1.FileName)
     End Sub
 
-    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If OpenFileDialog1.FileName = Nothing Then
             Me.BackgroundImage = My.Resources.Resources._25_03_without_darkness1
             My.Forms.Form.BackgroundImage = My.Resources.Resources._25_03_without_darkness1
