@@ -97,8 +97,8 @@ Public Class HttpDownloadClient
             If ([to] = HttpDownloadClientStatus.Pausing OrElse [to] = HttpDownloadClientStatus.Canceling) AndAlso request IsNot Nothing Then
                 request.Abort()
             End If
+            RaiseEvent StatusChanged([to])
         End SyncLock
-        RaiseEvent StatusChanged([to])
         Return True
     End Function
 
